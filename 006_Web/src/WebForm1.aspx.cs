@@ -6,6 +6,7 @@ using System.Web.UI.HtmlControls;
 using System.Web.UI.WebControls;
 using System.Web.UI.WebControls.WebParts;
 using Погода_Web.net.webservicex.www;
+using Read_HTML.net.webservicex.www;
 using System.Xml;
 
 namespace Погода_Web

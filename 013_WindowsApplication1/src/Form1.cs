@@ -59,14 +59,14 @@ namespace WindowsApplication1
 		
 		private void Запись(object sender, EventArgs e)
 		{
+			// The fields are converted before FileMode.Create truncates the file, so non-numeric
+			// input throws and leaves the saved record as it was.
+			int N = Convert.ToInt32(TextBox1.Text);
+			string fio = Convert.ToString(TextBox2.Text);
+			float sball = Convert.ToSingle(TextBox3.Text);
 			BinaryWriter usp = new BinaryWriter(File.Open(@"C:\student.usp", FileMode.Create));
 			try
 			{
-				// Conversion runs after FileMode.Create has truncated the file, so non-numeric
-				// input throws and leaves it empty or partial.
-				int N = Convert.ToInt32(TextBox1.Text);
-				string fio = Convert.ToString(TextBox2.Text);
-				float sball = Convert.ToSingle(TextBox3.Text);
 				usp.Write(N);
 				usp.Write(fio);
 				usp.Write(sball);

@@ -16,17 +16,16 @@ Friend Module Data
         Return Date.ParseExact(record.@Date, "yyyy-MM-dd", CultureInfo.InvariantCulture)
     End Function
 
-    ' One table named tableName, a column for each attribute of the records, a row for each record.
-    Function Table(ByVal dataSetName As String, ByVal tableName As String, ByVal records As IEnumerable(Of XElement)) As DataSet
+    ' One table named tableName with the given columns and a row for each record, filled from the
+    ' record's attributes of the same names.
+    Function Table(ByVal dataSetName As String, ByVal tableName As String, ByVal columns As IEnumerable(Of String), ByVal records As IEnumerable(Of XElement)) As DataSet
         Dim result As New DataSet(dataSetName)
         Dim rows As DataTable = result.Tables.Add(tableName)
+        For Each column As String In columns
+            rows.Columns.Add(column)
+        Next
         For Each record As XElement In records
-            Dim row As DataRow = rows.NewRow()
-            For Each field As XAttribute In record.Attributes()
-                If Not rows.Columns.Contains(field.Name.LocalName) Then rows.Columns.Add(field.Name.LocalName)
-                row(field.Name.LocalName) = field.Value
-            Next
-            rows.Rows.Add(row)
+            rows.Rows.Add((From column As DataColumn In rows.Columns Select CObj(record.Attribute(column.ColumnName)?.Value)).ToArray())
         Next
         Return result
     End Function

@@ -29,7 +29,6 @@ esac
 
 stop
 mkdir -p "$run"
-export MONO_IOMAP=all
 fastcgi-mono-server4 /applications=/:"$here" /socket=tcp:127.0.0.1:$((STUBS_PORT + 1000)) > "$run/stubs.log" 2>&1 &
 echo $! > "$run/fastcgi-stubs.pid"
 fastcgi-mono-server4 /applications=/:"$web" /socket=tcp:127.0.0.1:$((WEB_PORT + 1000)) > "$run/web.log" 2>&1 &

@@ -1,4 +1,3 @@
-Imports System.Threading
 Imports System.Xml
 Imports Валюты_Россия.ru.cbr.www
 
@@ -66,14 +65,11 @@ Public Class DailyInfoTests
     <Fact>
     Public Sub GetCursOnDateAsyncRaisesGetCursOnDateCompletedWithTheRates()
         Dim client As New DailyInfo()
-        Dim done As New ManualResetEventSlim()
-        Dim rates As DataSet = Nothing
-        AddHandler client.GetCursOnDateCompleted, Sub(sender, e)
-                                                      rates = e.Result
-                                                      done.Set()
-                                                  End Sub
-        client.GetCursOnDateAsync(#1/9/2013#)
-        Assert.True(done.Wait(TimeSpan.FromSeconds(30)))
+        Dim rates As DataSet = Stand_ins.Completed(Of DataSet)(
+            Sub(hand)
+                AddHandler client.GetCursOnDateCompleted, Sub(sender, e) hand(e.Result)
+                client.GetCursOnDateAsync(#1/9/2013#)
+            End Sub)
         Assert.Equal({"30.3727", "39.6917", "48.7373", "20.1416", "3.5399"}, Column(rates, "Rate"))
     End Sub
 End Class

@@ -1,4 +1,3 @@
-Imports System.Threading
 Imports Валюты.by.nbrb.www
 
 Public Class ExRatesTests
@@ -46,14 +45,11 @@ Public Class ExRatesTests
     <Fact>
     Public Sub ExRatesDailyAsyncRaisesExRatesDailyCompletedWithTheTable()
         Dim client As New ExRates()
-        Dim done As New ManualResetEventSlim()
-        Dim rates As DataSet = Nothing
-        AddHandler client.ExRatesDailyCompleted, Sub(sender, e)
-                                                     rates = e.Result
-                                                     done.Set()
-                                                 End Sub
-        client.ExRatesDailyAsync(#1/9/2013#)
-        Assert.True(done.Wait(TimeSpan.FromSeconds(30)))
+        Dim rates As DataSet = Stand_ins.Completed(Of DataSet)(
+            Sub(hand)
+                AddHandler client.ExRatesDailyCompleted, Sub(sender, e) hand(e.Result)
+                client.ExRatesDailyAsync(#1/9/2013#)
+            End Sub)
         Assert.Equal({"8590", "11220", "281", "2740"}, Column(rates, "Cur_OfficialRate"))
     End Sub
 End Class

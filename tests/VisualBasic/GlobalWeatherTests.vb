@@ -1,4 +1,3 @@
-Imports System.Threading
 Imports System.Xml.Linq
 Imports Read_HTML.net.webservicex
 
@@ -28,14 +27,11 @@ Public Class GlobalWeatherTests
     <Fact>
     Public Sub GetWeatherAsyncRaisesGetWeatherCompletedWithTheReport()
         Dim client As New www.GlobalWeather()
-        Dim done As New ManualResetEventSlim()
-        Dim report As String = Nothing
-        AddHandler client.GetWeatherCompleted, Sub(sender, e)
-                                                   report = e.Result
-                                                   done.Set()
-                                               End Sub
-        client.GetWeatherAsync("Paris", "France")
-        Assert.True(done.Wait(TimeSpan.FromSeconds(30)))
+        Dim report As String = Stand_ins.Completed(Of String)(
+            Sub(hand)
+                AddHandler client.GetWeatherCompleted, Sub(sender, e) hand(e.Result)
+                client.GetWeatherAsync("Paris", "France")
+            End Sub)
         Assert.Contains("<Location>Paris", report)
     End Sub
 

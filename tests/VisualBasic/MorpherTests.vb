@@ -1,4 +1,3 @@
-Imports System.Threading
 Imports Client_Morpher.ru.morpher.www
 
 Public Class MorpherTests
@@ -32,14 +31,11 @@ Public Class MorpherTests
     <Fact>
     Public Sub GetFormsAsyncRaisesGetFormsCompletedWithTheForms()
         Dim client As New Morpher()
-        Dim done As New ManualResetEventSlim()
-        Dim forms As String() = Nothing
-        AddHandler client.GetFormsCompleted, Sub(sender, e)
-                                                 forms = e.Result
-                                                 done.Set()
-                                             End Sub
-        client.GetFormsAsync("неделя")
-        Assert.True(done.Wait(TimeSpan.FromSeconds(30)))
+        Dim forms As String() = Stand_ins.Completed(Of String())(
+            Sub(hand)
+                AddHandler client.GetFormsCompleted, Sub(sender, e) hand(e.Result)
+                client.GetFormsAsync("неделя")
+            End Sub)
         Assert.Equal({"неделя", "недели", "неделе", "неделю", "неделей", "неделе"}, forms)
     End Sub
 End Class

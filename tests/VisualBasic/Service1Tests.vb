@@ -1,4 +1,3 @@
-Imports System.Threading
 Imports System.Web.Services.Protocols
 Imports WindowsApplication1.localhost
 
@@ -16,14 +15,11 @@ Public Class Service1Tests
     <Fact>
     Public Sub СуммаAsyncRaisesСуммаCompletedWithTheSum()
         Dim client As New Service1()
-        Dim done As New ManualResetEventSlim()
-        Dim result As String = Nothing
-        AddHandler client.СуммаCompleted, Sub(sender, e)
-                                              result = e.Result
-                                              done.Set()
-                                          End Sub
-        client.СуммаAsync("40", "2")
-        Assert.True(done.Wait(TimeSpan.FromSeconds(30)))
+        Dim result As String = Stand_ins.Completed(Of String)(
+            Sub(hand)
+                AddHandler client.СуммаCompleted, Sub(sender, e) hand(e.Result)
+                client.СуммаAsync("40", "2")
+            End Sub)
         Assert.Equal("42", result)
     End Sub
 

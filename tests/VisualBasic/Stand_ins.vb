@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports System.Threading
 
 ' Mono's settings provider reads "<entry assembly>.config"; under the test host no assembly is the
 ' entry one, so the test assembly, an empty program, is made the entry once, and the clients then
@@ -18,6 +19,18 @@ Public Module Stand_ins
     Public Sub Use()
         Assert.True(entry)
     End Sub
+
+    ' Starts an asynchronous call whose Completed handler hands its result on, and waits for it.
+    Public Function Completed(Of T)(ByVal start As Action(Of Action(Of T))) As T
+        Dim done As New ManualResetEventSlim()
+        Dim result As T
+        start(Sub(value)
+                  result = value
+                  done.Set()
+              End Sub)
+        Assert.True(done.Wait(TimeSpan.FromSeconds(30)))
+        Return result
+    End Function
 
     Public Sub Main()
     End Sub

@@ -19,10 +19,8 @@ namespace WindowsApplication1.My {
     internal class MyApplication : WindowsFormsApplicationBase {
         
         public MyApplication() : base(AuthenticationMode.Windows) {
-            IsSingleInstance = false;
             EnableVisualStyles = true;
             SaveMySettingsOnExit = true;
-            ShutdownStyle = ShutdownMode.AfterMainFormCloses;
         }
         
         protected override void OnCreateMainForm() {

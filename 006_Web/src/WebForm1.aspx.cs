@@ -55,13 +55,20 @@ namespace Погода_Web
             // With no resolver set, LoadXml does not fetch external DTDs or entities, so parsing
             // the report needs no further network access.
             xmlDoc.XmlResolver = null;
-            xmlDoc.LoadXml(str);
-            // The report's root element is assumed to be child 1, after the XML declaration; if
-            // the reply has no declaration, this reads past the root and returns null.
-            XmlNode oNode = xmlDoc.ChildNodes.Item(1);
+            try
+            {
+                xmlDoc.LoadXml(str);
+            }
+            catch (XmlException)
+            {
+                // Not a report (such as "Data Not Found"): TextBox1 shows the reply, Label1 stays empty.
+                return;
+            }
+            // The report's root element, whether or not an XML declaration comes before it.
+            XmlNode oNode = xmlDoc.DocumentElement;
             
             var el = oNode["Temperature"];
-            Label1.Text = "Температура воздуха в Москве: " + el.InnerText;
+            if (el != null) Label1.Text = "Температура воздуха в Москве: " + el.InnerText;
         }
     }
 }

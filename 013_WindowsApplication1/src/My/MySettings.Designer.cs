@@ -27,7 +27,6 @@ namespace WindowsApplication1.My {
         
         public static MySettings Default {
             get {
-                object addedHandlerLockObject = MySettings.addedHandlerLockObject;
                 if ((MySettings.addedHandler == false)) {
                     lock (addedHandlerLockObject) {
                         if ((MySettings.addedHandler == false)) {

@@ -9,12 +9,12 @@ namespace WindowsApplication1
 	public partial class Form1
 	{
 
-	[DebuggerNonUserCode()]
-	public Form1()
+		[DebuggerNonUserCode()]
+		public Form1()
 		{
-		// Subscribed before InitializeComponent, so captions are set at load.
-		Load += Form1_Load;
-		InitializeComponent();
+			// Subscribed before InitializeComponent, so captions are set at load.
+			Load += Form1_Load;
+			InitializeComponent();
 		}
 		
 		private void Form1_Load(object sender, EventArgs e)
@@ -33,22 +33,19 @@ namespace WindowsApplication1
 		private void Чтение(object sender, EventArgs e)
 		{
 			// A missing file leaves the fields untouched.
-			if (!File.Exists(@"C:\student.usp"))
-			{
-			}
-			else
+			if (File.Exists(@"C:\student.usp"))
 			{
 				BinaryReader usp = new BinaryReader(File.OpenRead(@"C:\student.usp"));
 				try
 				{
-				// Fields must be read in the order Запись writes them: Int32, length-prefixed
-				// string, Single. Changing either side alone breaks the file.
-				int N = usp.ReadInt32();
-				string fio = usp.ReadString();
-				float sball = usp.ReadSingle();
-				TextBox1.Text = Convert.ToString(N);
-				TextBox2.Text = Convert.ToString(fio);
-				TextBox3.Text = Convert.ToString(sball);
+					// Fields must be read in the order Запись writes them: Int32, length-prefixed
+					// string, Single. Changing either side alone breaks the file.
+					int N = usp.ReadInt32();
+					string fio = usp.ReadString();
+					float sball = usp.ReadSingle();
+					TextBox1.Text = Convert.ToString(N);
+					TextBox2.Text = fio;
+					TextBox3.Text = Convert.ToString(sball);
 				}
 				finally
 				{
@@ -62,7 +59,7 @@ namespace WindowsApplication1
 			// The fields are converted before FileMode.Create truncates the file, so non-numeric
 			// input throws and leaves the saved record as it was.
 			int N = Convert.ToInt32(TextBox1.Text);
-			string fio = Convert.ToString(TextBox2.Text);
+			string fio = TextBox2.Text;
 			float sball = Convert.ToSingle(TextBox3.Text);
 			BinaryWriter usp = new BinaryWriter(File.Open(@"C:\student.usp", FileMode.Create));
 			try
